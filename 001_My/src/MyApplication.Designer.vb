@@ -16,7 +16,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.psmtntiu.SPUGBTNN
+            Me.MainForm = Global.PsNeverSitOut.My.MyProject.Forms.FormBackground
         End Sub
     End Class
 End Namespace
