@@ -129,6 +129,7 @@ Public Class FrmOpzioniTests
     <InlineData("abc", ClsString.Time, 1)>
     <InlineData("0", ClsString.Time, 1)>
     <InlineData("100", ClsString.Time, 1)>
+    <InlineData("99999999999", ClsString.Time, 1)>
     <InlineData("99", "99", 0)>
     Public Sub BankTimeOutside1To99IsReplaced(ByVal Typed As String, ByVal Kept As String, ByVal Messages As Integer)
         Dim Shown As New List(Of String)

@@ -145,7 +145,7 @@ Public Class FrmOpzioni
 
         ' Accepted range is 1 to 99 inclusive; 0 or 100 is rejected the same way as text that is
         ' not a number.
-        If CType(Me.TxtTimeBank.Text, Integer) < 1 OrElse CType(Me.TxtTimeBank.Text, Integer) > 99 Then
+        If Math.Round(CDbl(Me.TxtTimeBank.Text)) < 1 OrElse Math.Round(CDbl(Me.TxtTimeBank.Text)) > 99 Then
 
             Me.TxtTimeBank.Text = String.Empty
 
