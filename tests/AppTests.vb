@@ -1,6 +1,3 @@
-Imports System.Diagnostics
-Imports PsNeverSitOut
-
 Public Class AppTests
     Inherits UiTest
 

@@ -1,7 +1,3 @@
-Imports System.Drawing
-Imports System.Reflection
-Imports PsNeverSitOut
-
 Public Class FrmOpzioniTests
     Inherits UiTest
 

@@ -1,5 +1,3 @@
-Imports PsNeverSitOut
-
 ' The forms share one UI.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
