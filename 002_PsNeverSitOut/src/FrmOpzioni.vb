@@ -158,7 +158,7 @@ Public Class FrmOpzioni
 
     End Sub
 
-    Private Sub Panel_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+    Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
 
         ControlPaint.DrawBorder(e.Graphics, New Rectangle(0, 0, Me.Panel1.Width, Me.Panel1.Height), Color.DarkGray, ButtonBorderStyle.Solid)
 
